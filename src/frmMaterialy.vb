@@ -4,7 +4,12 @@ Public Class frmMaterialy
         ' Units load first because the unit combo column looks up each material's ID_Merna_Jed in
         ' tblMerneJednotky.
         Me.TblMerneJednotkyTableAdapter.Fill(Me.DsData.tblMerneJednotky)
+        ' Mono's grid turns rows arriving in its empty bound list into a blank new row, so it lets
+        ' go of the list until the materials are in.
+        DataGridViewMono.Nasad(dgMaterialy)
+        dgMaterialy.DataSource = Nothing
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
+        dgMaterialy.DataSource = TblMaterialBindingSource
 
     End Sub
     'validace datagridView
