@@ -36,8 +36,7 @@ Namespace dsDataTableAdapters
 
         'Zapíše řádky tabulky v daném stavu (vložené, upravené nebo smazané).
         Public Function Update(table As DataTable, stav As DataViewRowState) As Integer
-            Dim radky = table.Select("", "", stav)
-            Return If(radky.Length = 0, 0, adapter.Update(radky))
+            Return adapter.Update(table.Select("", "", stav))
         End Function
     End Class
 
