@@ -57,6 +57,8 @@ Public Class frmMaterialy
     Private Sub frmMaterialy_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' GetChanges returns Nothing when no row was added, changed or deleted; answering No
         ' closes without saving.
+        ' EndEdit first commits the row still being edited, as Ulozit does.
+        TblMaterialBindingSource.EndEdit()
         If Not IsNothing(DsData.GetChanges) Then
             If (MsgBox("Chcete před zavřením uložit změny?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "DATA BYLA ZMĚNĚNA") = MsgBoxResult.Yes) Then
                 Ulozit()

@@ -106,6 +106,10 @@ Public Class MaterialyTests
         f.dgMaterialy.CurrentCell = Bunka(f, 1, "Koment")
         Assert.True(Zavri(f, DialogResult.Yes))
         Assert.Equal("Matka", Dotaz("SELECT Nazev_Mat FROM tblMaterial WHERE ID_Materialu = 1"))
+        f = Otevri()
+        Napis(f, 0, "Nazev_Mat", "Podložka")
+        Assert.True(Zavri(f, DialogResult.Yes))
+        Assert.Equal("Podložka", Dotaz("SELECT Nazev_Mat FROM tblMaterial WHERE ID_Materialu = 1"))
     End Sub
 
     <Fact>
